@@ -1,0 +1,35 @@
+Public Class frmLogin
+
+    Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
+        Try
+            'attempt to save to DB
+            Dim ins As Integer
+            Form1.ErrMessage = "خطأ في إضافة البريد الإلكتروني"
+            Form1.userEmail = txtEmail.Text.Trim()
+            Form1.userPassword = txtPassword.Text.Trim()
+            Form1.custID = Form1.GetUserID(Form1.userEmail, Form1.userPassword)
+            If (Form1.custID <> 0) Then
+                If Form1.myAccConn.State = ConnectionState.Closed Then Form1.myAccConn.Open()
+                Form1.query = _
+                    "INSERT INTO users (userEmail, userPassword) " _
+                    & "VALUES (?, ?)"
+                Dim SQLcmd As New OleDb.OleDbCommand
+                SQLcmd.Connection = Form1.myAccConn
+                SQLcmd.CommandText = Form1.query
+                SQLcmd.Parameters.AddWithValue("@userEmail", Form1.userEmail)
+                SQLcmd.Parameters.AddWithValue("@userPassword", Form1.userPassword)
+                ins = SQLcmd.ExecuteNonQuery()
+                Me.Tag = "OK"
+                Me.Close()
+            End If
+        Catch ex As Exception
+            MsgBox(Form1.ErrMessage & vbCr & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
+        Me.Tag = "Cancel"
+        Me.Close()
+    End Sub
+
+End Class
