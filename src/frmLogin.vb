@@ -17,7 +17,10 @@ Public Class frmLogin
                 SQLcmd.Connection = Form1.myAccConn
                 SQLcmd.CommandText = Form1.query
                 SQLcmd.Parameters.AddWithValue("@userEmail", Form1.userEmail)
-                SQLcmd.Parameters.AddWithValue("@userPassword", Form1.userPassword)
+                'the password is kept only as a random salt and its PBKDF2 hash, "salt:hash" in Base64
+                Using pbkdf2 As New System.Security.Cryptography.Rfc2898DeriveBytes(Form1.userPassword, 16, 100000, System.Security.Cryptography.HashAlgorithmName.SHA256)
+                    SQLcmd.Parameters.AddWithValue("@userPassword", Convert.ToBase64String(pbkdf2.Salt) & ":" & Convert.ToBase64String(pbkdf2.GetBytes(32)))
+                End Using
                 ins = SQLcmd.ExecuteNonQuery()
                 Me.Tag = "OK"
                 Me.Close()

@@ -20,7 +20,12 @@ Public Class LoginTests
     <Test>
     Public Sub RightPasswordSavesTheUserAndEndsTheDialog()
         Dim login As frmLogin = PressOK("x@y.z", "other")
-        Assert.AreEqual("x@y.z|other", Sql(savedUsers))
+        Dim saved() As String = Sql(savedUsers).ToString().Split("|"c, ":"c)
+        Assert.AreEqual("x@y.z", saved(0))
+        'the password is kept only as its salted hash
+        Using pbkdf2 As New Security.Cryptography.Rfc2898DeriveBytes("other", Convert.FromBase64String(saved(1)), 100000, Security.Cryptography.HashAlgorithmName.SHA256)
+            Assert.AreEqual(Convert.ToBase64String(pbkdf2.GetBytes(32)), saved(2))
+        End Using
         Assert.AreEqual("OK", login.Tag)
         Assert.IsFalse(login.Visible)
     End Sub
