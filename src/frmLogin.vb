@@ -3,7 +3,6 @@ Public Class frmLogin
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
         Try
             'attempt to save to DB
-            Dim ins As Integer
             Form1.ErrMessage = "خطأ في إضافة البريد الإلكتروني"
             Form1.userEmail = txtEmail.Text.Trim()
             Form1.userPassword = txtPassword.Text.Trim()
@@ -21,7 +20,7 @@ Public Class frmLogin
                 Using pbkdf2 As New System.Security.Cryptography.Rfc2898DeriveBytes(Form1.userPassword, 16, 100000, System.Security.Cryptography.HashAlgorithmName.SHA256)
                     SQLcmd.Parameters.AddWithValue("@userPassword", Convert.ToBase64String(pbkdf2.Salt) & ":" & Convert.ToBase64String(pbkdf2.GetBytes(32)))
                 End Using
-                ins = SQLcmd.ExecuteNonQuery()
+                SQLcmd.ExecuteNonQuery()
                 Me.Tag = "OK"
                 Me.Close()
             End If
